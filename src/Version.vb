@@ -1,0 +1,83 @@
+Imports System.IO
+Imports System.Net
+Imports Microsoft.Win32
+Public Class Version
+
+    Public Shared Sub Main()
+
+
+        Dim sourceURL As String = "http://updates.example/downloads/AcuteMigraine/version.html" 'application version file
+        Dim folder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\Example_Software"
+
+        Try
+
+            Dim req As HttpWebRequest = HttpWebRequest.Create(sourceURL.ToString())
+            req.UseDefaultCredentials = True
+            req.PreAuthenticate = True
+            req.Credentials = CredentialCache.DefaultCredentials
+
+            Dim resp As HttpWebResponse = req.GetResponse()
+            Dim sr As Stream = resp.GetResponseStream()
+
+            Dim ms As Byte() = New Byte(100000) {}
+            Dim read As Integer = ms.Length
+            Dim numBytesToRead As Integer = read
+
+            Dim numBytesRead As Integer = 0
+
+            Do While numBytesToRead > 0
+                Dim n As Integer = sr.Read(ms, numBytesRead, numBytesToRead)
+
+                If n = 0 Then
+                    Exit Do
+                End If
+
+                numBytesRead += n
+                numBytesToRead -= n
+
+            Loop
+
+            File.Create(folder + "\acutemigraine_version.txt").Dispose()
+
+            Dim fs As New FileStream(folder + "\acutemigraine_version.txt", FileMode.OpenOrCreate, FileAccess.Write)
+
+            fs.Write(ms, 0, numBytesRead)
+            sr.Close()
+            fs.Close()
+
+            Dim sr2 As StreamReader = New StreamReader(folder + "\acutemigraine_version.txt")
+            Dim newVersion As Integer = CInt(sr2.ReadToEnd().Replace(".", "").Substring(0, 4)) 'contains the version information
+            sr2.Close()
+
+            'version number comparison and choice to update or not 
+            If newVersion > CInt(Application.ProductVersion.Replace(".", "")) Then
+
+                Dim mb As Integer = MessageBox.Show("Would you like to download and install the new version?",
+                                   "New Version Available", MessageBoxButtons.YesNo)
+                If mb = vbNo Then
+                ElseIf mb = vbYes Then
+                    DownloadNewVersion()
+                End If
+            Else
+
+            End If
+
+
+        Catch ex As Exception
+            MsgBox("Error establishing connection to update website.")
+        End Try
+    End Sub
+
+    Public Shared Sub DownloadNewVersion()
+
+        Dim web As New WebClient
+        web.UseDefaultCredentials = True
+        web.Credentials = CredentialCache.DefaultCredentials
+
+        Dim SourceURL As String = "http://updates.example/downloads/AcuteMigraine/AcuteMigraine Installer.zip"
+        web.DownloadFile(SourceURL, My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.zip")
+
+        Process.Start(My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.zip\AcuteMigraine Installer.exe")
+        Environment.Exit(0)
+    End Sub
+End Class
