@@ -57,6 +57,7 @@ Public Class AcuteMigraineTests
 
     <Fact> Public Sub AddPutsNewEntryAtTopWithCurrentTime()
         Using form As AcuteMigraineForm = ShownForm()
+            form.MigraineListDataGridView.Rows.Add(#1/2/2026#)
             Dim before As Date = Now
             form.AddButton.PerformClick()
             Assert.InRange(CDate(form.MigraineListDataGridView.Rows(0).Cells(0).Value), before, Now)
@@ -83,7 +84,8 @@ Public Class AcuteMigraineTests
         Using form As AcuteMigraineForm = ShownForm()
             Dim grid As DataGridView = form.MigraineListDataGridView
             form.AddButton.PerformClick()
-            grid.Rows(0).Selected = True
+            form.AddButton.PerformClick()
+            grid.Rows(1).Selected = True
             Dim count As Integer = grid.Rows.Count
             Assert.Equal({"Are you sure you want to remove the selected row?"}, Answering(DialogResult.No, AddressOf form.RemoveButton.PerformClick))
             Assert.Equal(count, grid.Rows.Count)
