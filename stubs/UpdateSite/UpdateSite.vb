@@ -22,9 +22,9 @@ Public Module UpdateSite
                 Dim target As String = reader.ReadLine().Split(" "c)(1)
                 Do While reader.ReadLine() <> ""
                 Loop
-                Dim name As String = Path.GetFileName(Uri.UnescapeDataString(New Uri(New Uri("http://localhost"), target).AbsolutePath))
-                Dim found As Boolean = File.Exists(Path.Combine(folder, name))
-                Dim body As Byte() = If(found, File.ReadAllBytes(Path.Combine(folder, name)), New Byte() {})
+                Dim served As String = Path.Combine(folder, Path.GetFileName(Uri.UnescapeDataString(New Uri(New Uri("http://localhost"), target).AbsolutePath)))
+                Dim found As Boolean = File.Exists(served)
+                Dim body As Byte() = If(found, File.ReadAllBytes(served), New Byte() {})
                 Dim head As Byte() = Encoding.ASCII.GetBytes("HTTP/1.1 " & If(found, "200 OK", "404 Not Found") & vbCrLf &
                     "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
                 stream.Write(head, 0, head.Length)
