@@ -20,10 +20,12 @@ Public Class AcuteMigraineForm
         Next
     End Function
     Function SaveSettings()
-        My.Settings.WindowWidth = Me.Size.Width
-        My.Settings.WindowHeight = Me.Size.Height
-        My.Settings.WindowX = Me.Location.X
-        My.Settings.WindowY = Me.Location.Y
+        ' A minimized or maximized window keeps the size and place it has when restored.
+        Dim bounds As System.Drawing.Rectangle = If(Me.WindowState = FormWindowState.Normal, Me.Bounds, Me.RestoreBounds)
+        My.Settings.WindowWidth = bounds.Width
+        My.Settings.WindowHeight = bounds.Height
+        My.Settings.WindowX = bounds.X
+        My.Settings.WindowY = bounds.Y
         ' All eleven collections are emptied and refilled together so they stay the same length
         ' and in grid row order. Cell indexes 0 to 10 follow the column order set in the designer.
         My.Settings.Start.Clear()
@@ -68,6 +70,7 @@ Public Class AcuteMigraineForm
     Private Sub NewButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
         ' New rows go at the top, with the current time as start.
         Me.MigraineListDataGridView.Rows.Insert(0, New Object() {Now, "", ""})
+        Call Me.UpdateCalendar()
     End Sub
     Private Sub RemoveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveButton.Click
         Dim result As Integer = MessageBox.Show("Are you sure you want to remove the selected row?", "Remove Row?", MessageBoxButtons.YesNo)
@@ -80,6 +83,7 @@ Public Class AcuteMigraineForm
         ElseIf result = DialogResult.No Then
 
         End If
+        Call Me.UpdateCalendar()
     End Sub
     Private Sub RecommendationsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DuplicateButton.Click
         Dim n As Integer
@@ -97,8 +101,9 @@ Public Class AcuteMigraineForm
             ' are left empty.
             Me.MigraineListDataGridView.Rows.Insert(0, New Object() {Now, Severity, Location, Aura, Medication, Breakfast, Lunch, Dinner})
         Next
+        Call Me.UpdateCalendar()
     End Sub
-    Private Sub MigraineListDataGridView_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles MigraineListDataGridView.CellContentClick
+    Private Sub MigraineListDataGridView_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles MigraineListDataGridView.CellContentClick, MigraineListDataGridView.CellValueChanged
         Call Me.UpdateCalendar()
     End Sub
     Private Sub AnalyzeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnalyzeButton.Click

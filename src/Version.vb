@@ -46,11 +46,11 @@ Public Class Version
             fs.Close()
 
             Dim sr2 As StreamReader = New StreamReader(folder + "\acutemigraine_version.txt")
-            Dim newVersion As Integer = CInt(sr2.ReadToEnd().Replace(".", "").Substring(0, 4)) 'contains the version information
+            Dim newVersion As System.Version = New System.Version(sr2.ReadToEnd().Trim()) 'contains the version information
             sr2.Close()
 
             'version number comparison and choice to update or not 
-            If newVersion > CInt(Application.ProductVersion.Replace(".", "")) Then
+            If newVersion > New System.Version(Application.ProductVersion) Then
 
                 Dim mb As Integer = MessageBox.Show("Would you like to download and install the new version?",
                                    "New Version Available", MessageBoxButtons.YesNo)
@@ -74,10 +74,13 @@ Public Class Version
         web.UseDefaultCredentials = True
         web.Credentials = CredentialCache.DefaultCredentials
 
-        Dim SourceURL As String = "http://updates.example/downloads/AcuteMigraine/AcuteMigraine Installer.zip"
+        Dim SourceURL As String = "https://updates.example/downloads/AcuteMigraine/AcuteMigraine Installer.zip"
         web.DownloadFile(SourceURL, My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.zip")
 
-        Process.Start(My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.zip\AcuteMigraine Installer.exe")
+        Using zip As ZipArchive = ZipFile.OpenRead(My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.zip")
+            zip.GetEntry("AcuteMigraine Installer.exe").ExtractToFile(My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.exe", True)
+        End Using
+        Process.Start(My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.exe")
         Environment.Exit(0)
     End Sub
 End Class

@@ -1,14 +1,17 @@
 Imports System.IO
+Imports System.IO.Compression
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Reflection
+Imports System.Security.Cryptography.X509Certificates
 
 Public Class AcuteMigraineTests
     Private Shared ReadOnly Site As String = Path.Combine(Path.GetTempPath(), "AcuteMigraineSite")
     Private Shared ReadOnly SitePort As Integer
 
     ' Form Load runs the update check: the stand-in serves a version that is not newer, so no box
-    ' shows. The Example_Software folder is made as the installer would.
+    ' shows. The Example_Software folder is made as the installer would. The test command has made the
+    ' stand-in's certificate in ApplicationData (XDG_CONFIG_HOME) and trusted it there.
     Shared Sub New()
         Directory.CreateDirectory(Site)
         File.WriteAllText(Path.Combine(Site, "version.html"), "1.0.0.0")
@@ -16,7 +19,7 @@ Public Class AcuteMigraineTests
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         SitePort = CType(listener.LocalEndpoint, IPEndPoint).Port
-        Dim server As New Threading.Thread(Sub() UpdateSite.Serve(Site, listener))
+        Dim server As New Threading.Thread(Sub() UpdateSite.Serve(Site, listener, New X509Certificate2(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "site.pfx"), "")))
         server.IsBackground = True
         server.Start()
         WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", SitePort)
@@ -132,22 +135,31 @@ Public Class AcuteMigraineTests
     End Sub
 
     ' Update check: a version that is not newer is kept and asks nothing; a newer one asks, No
-    ' downloads nothing and Yes downloads the installer zip into Temp.
+    ' downloads nothing and Yes downloads the installer zip into Temp and takes the installer out of it.
     <Fact> Public Sub UpdateCheckKeepsServedVersionAndAsksOnlyWhenNewer()
         Dim versionFile As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Example_Software", "acutemigraine_version.txt")
         Dim zip As String = Path.Combine(Path.GetTempPath(), "AcuteMigraine Installer.zip")
+        Dim installer As String = Path.Combine(Path.GetTempPath(), "AcuteMigraine Installer.exe")
         Dim ask As String = "Would you like to download and install the new version?"
         File.Delete(zip)
+        File.Delete(installer)
         Assert.Empty(Answering(DialogResult.No, AddressOf Version.Main))
         Assert.Equal("1.0.0.0", File.ReadAllText(versionFile))
         Try
+            File.WriteAllText(Path.Combine(Site, "version.html"), "10.0.0.0")
+            Assert.Equal({ask}, Answering(DialogResult.No, AddressOf Version.Main))
             File.WriteAllText(Path.Combine(Site, "version.html"), "1.0.0.1")
-            File.WriteAllText(Path.Combine(Site, "AcuteMigraine Installer.zip"), "installer")
+            File.Delete(Path.Combine(Site, "AcuteMigraine Installer.zip"))
+            Using served As ZipArchive = ZipFile.Open(Path.Combine(Site, "AcuteMigraine Installer.zip"), ZipArchiveMode.Create)
+                Using entry As New StreamWriter(served.CreateEntry("AcuteMigraine Installer.exe").Open())
+                    entry.Write("installer")
+                End Using
+            End Using
             Assert.Equal({ask}, Answering(DialogResult.No, AddressOf Version.Main))
             Assert.False(File.Exists(zip))
-            ' Starting the installer from inside the zip throws under Mono, so the error shows next.
+            ' This installer is not a program that Mono can start, so the error shows next.
             Assert.Equal({ask, "Error establishing connection to update website."}, Answering(DialogResult.Yes, AddressOf Version.Main))
-            Assert.Equal("installer", File.ReadAllText(zip))
+            Assert.Equal("installer", File.ReadAllText(installer))
         Finally
             File.WriteAllText(Path.Combine(Site, "version.html"), "1.0.0.0")
         End Try

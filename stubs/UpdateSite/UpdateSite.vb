@@ -2,26 +2,47 @@
 ' given to it: a request for any path gets the file of that name in the folder, so the program's
 ' version.html and "AcuteMigraine Installer.zip" come from there; any other name gets 404. The
 ' program reaches it through Mono's http_proxy setting, which puts the whole URL in the request line.
-' Usage: mono UpdateSite.exe FOLDER PORT
+' An https URL comes as CONNECT: the tunnel is opened and the request inside it is read over TLS with
+' the certificate given, which the program must trust (see the certificate script beside this file).
+' Usage: mono UpdateSite.exe FOLDER PORT CERTIFICATE.pfx
 Imports System.IO
 Imports System.Net
+Imports System.Net.Security
 Imports System.Net.Sockets
+Imports System.Security.Cryptography.X509Certificates
 Imports System.Text
 Public Module UpdateSite
     Sub Main(ByVal args As String())
         Dim listener As New TcpListener(IPAddress.Loopback, CInt(args(1)))
         listener.Start()
-        Serve(args(0), listener)
+        Serve(args(0), listener, New X509Certificate2(args(2), ""))
     End Sub
     ' Answers each request in turn, for as long as the process runs.
-    Public Sub Serve(ByVal folder As String, ByVal listener As TcpListener)
+    Public Sub Serve(ByVal folder As String, ByVal listener As TcpListener, ByVal certificate As X509Certificate2)
         Do
             Using client As TcpClient = listener.AcceptTcpClient()
-                Dim stream As NetworkStream = client.GetStream()
+                Dim stream As Stream = client.GetStream()
                 Dim reader As New StreamReader(stream, Encoding.ASCII)
-                Dim target As String = reader.ReadLine().Split(" "c)(1)
+                Dim request As String() = reader.ReadLine().Split(" "c)
                 Do While reader.ReadLine() <> ""
                 Loop
+                If request(0) = "CONNECT" Then
+                    Dim established As Byte() = Encoding.ASCII.GetBytes("HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
+                    stream.Write(established, 0, established.Length)
+                    Dim tls As New SslStream(stream)
+                    Try
+                        tls.AuthenticateAsServer(certificate)
+                    Catch ex As IOException
+                        ' The client refused the certificate and closed the connection.
+                        Continue Do
+                    End Try
+                    stream = tls
+                    reader = New StreamReader(stream, Encoding.ASCII)
+                    request = reader.ReadLine().Split(" "c)
+                    Do While reader.ReadLine() <> ""
+                    Loop
+                End If
+                Dim target As String = request(1)
                 Dim served As String = Path.Combine(folder, Path.GetFileName(Uri.UnescapeDataString(New Uri(New Uri("http://localhost"), target).AbsolutePath)))
                 Dim found As Boolean = File.Exists(served)
                 Dim body As Byte() = If(found, File.ReadAllBytes(served), New Byte() {})
