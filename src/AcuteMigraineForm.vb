@@ -103,7 +103,7 @@ Public Class AcuteMigraineForm
         Next
         Call Me.UpdateCalendar()
     End Sub
-    Private Sub MigraineListDataGridView_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles MigraineListDataGridView.CellContentClick, MigraineListDataGridView.CellValueChanged
+    Private Sub MigraineListDataGridView_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles MigraineListDataGridView.CellContentClick, MigraineListDataGridView.CellEndEdit
         Call Me.UpdateCalendar()
     End Sub
     Private Sub AnalyzeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnalyzeButton.Click
