@@ -75,12 +75,14 @@ Public Class Version
         web.Credentials = CredentialCache.DefaultCredentials
 
         Dim SourceURL As String = "https://updates.example/downloads/AcuteMigraine/AcuteMigraine Installer.zip"
-        web.DownloadFile(SourceURL, My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.zip")
+        Dim zipPath As String = My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.zip"
+        Dim installer As String = My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.exe"
+        web.DownloadFile(SourceURL, zipPath)
 
-        Using zip As ZipArchive = ZipFile.OpenRead(My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.zip")
-            zip.GetEntry("AcuteMigraine Installer.exe").ExtractToFile(My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.exe", True)
+        Using zip As ZipArchive = ZipFile.OpenRead(zipPath)
+            zip.GetEntry("AcuteMigraine Installer.exe").ExtractToFile(installer, True)
         End Using
-        Process.Start(My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.exe")
+        Process.Start(installer)
         Environment.Exit(0)
     End Sub
 End Class

@@ -23,9 +23,7 @@ Public Module UpdateSite
             Using client As TcpClient = listener.AcceptTcpClient()
                 Dim stream As Stream = client.GetStream()
                 Dim reader As New StreamReader(stream, Encoding.ASCII)
-                Dim request As String() = reader.ReadLine().Split(" "c)
-                Do While reader.ReadLine() <> ""
-                Loop
+                Dim request As String() = ReadRequest(reader)
                 If request(0) = "CONNECT" Then
                     Dim established As Byte() = Encoding.ASCII.GetBytes("HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
                     stream.Write(established, 0, established.Length)
@@ -38,9 +36,7 @@ Public Module UpdateSite
                     End Try
                     stream = tls
                     reader = New StreamReader(stream, Encoding.ASCII)
-                    request = reader.ReadLine().Split(" "c)
-                    Do While reader.ReadLine() <> ""
-                    Loop
+                    request = ReadRequest(reader)
                 End If
                 Dim target As String = request(1)
                 Dim served As String = Path.Combine(folder, Path.GetFileName(Uri.UnescapeDataString(New Uri(New Uri("http://localhost"), target).AbsolutePath)))
@@ -53,4 +49,11 @@ Public Module UpdateSite
             End Using
         Loop
     End Sub
+    ' Reads a request line, split at spaces, and skips its headers.
+    Private Function ReadRequest(ByVal reader As StreamReader) As String()
+        Dim request As String() = reader.ReadLine().Split(" "c)
+        Do While reader.ReadLine() <> ""
+        Loop
+        Return request
+    End Function
 End Module
