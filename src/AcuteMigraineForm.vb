@@ -67,7 +67,7 @@ Public Class AcuteMigraineForm
         Next
         Me.MigraineMonthCalendar.UpdateBoldedDates()
     End Function
-    Private Sub NewButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
+    Private Sub AddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
         ' New rows go at the top, with the current time as start.
         Me.MigraineListDataGridView.Rows.Insert(0, New Object() {Now, "", ""})
         Call Me.UpdateCalendar()
@@ -85,7 +85,7 @@ Public Class AcuteMigraineForm
         End If
         Call Me.UpdateCalendar()
     End Sub
-    Private Sub RecommendationsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DuplicateButton.Click
+    Private Sub DuplicateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DuplicateButton.Click
         Dim n As Integer
         Dim Severity, Location, Aura, Medication, Breakfast, Lunch, Dinner As String
         For Each row As DataGridViewRow In Me.MigraineListDataGridView.SelectedRows
