@@ -30,17 +30,17 @@ Partial Class AcuteMigraineForm
         Me.MigraineMonthCalendar = New System.Windows.Forms.MonthCalendar()
         Me.RemoveButton = New System.Windows.Forms.Button()
         Me.AnalyzeButton = New System.Windows.Forms.Button()
-        Me.Column3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Column1 = New System.Windows.Forms.DataGridViewComboBoxColumn()
-        Me.Column2 = New System.Windows.Forms.DataGridViewComboBoxColumn()
-        Me.Column4 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
-        Me.Column5 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
-        Me.Column9 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
-        Me.Column10 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
-        Me.Column11 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
-        Me.Column7 = New System.Windows.Forms.DataGridViewComboBoxColumn()
-        Me.Column6 = New System.Windows.Forms.DataGridViewComboBoxColumn()
-        Me.Column8 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.StartColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.SeverityColumn = New System.Windows.Forms.DataGridViewComboBoxColumn()
+        Me.LocationColumn = New System.Windows.Forms.DataGridViewComboBoxColumn()
+        Me.AuraColumn = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.MedicationColumn = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.BreakfastColumn = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.LunchColumn = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.DinnerColumn = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.LikelyCauseColumn = New System.Windows.Forms.DataGridViewComboBoxColumn()
+        Me.DurationColumn = New System.Windows.Forms.DataGridViewComboBoxColumn()
+        Me.NotesColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         CType(Me.MigraineListDataGridView, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -79,7 +79,7 @@ Partial Class AcuteMigraineForm
         Me.MigraineListDataGridView.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.MigraineListDataGridView.ColumnHeadersHeight = 40
         Me.MigraineListDataGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.MigraineListDataGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column3, Me.Column1, Me.Column2, Me.Column4, Me.Column5, Me.Column9, Me.Column10, Me.Column11, Me.Column7, Me.Column6, Me.Column8})
+        Me.MigraineListDataGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.StartColumn, Me.SeverityColumn, Me.LocationColumn, Me.AuraColumn, Me.MedicationColumn, Me.BreakfastColumn, Me.LunchColumn, Me.DinnerColumn, Me.LikelyCauseColumn, Me.DurationColumn, Me.NotesColumn})
         Me.MigraineListDataGridView.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
         Me.MigraineListDataGridView.EnableHeadersVisualStyles = False
         Me.MigraineListDataGridView.Location = New System.Drawing.Point(256, 12)
@@ -144,85 +144,85 @@ Partial Class AcuteMigraineForm
         Me.AnalyzeButton.UseVisualStyleBackColor = True
         Me.AnalyzeButton.Visible = False
         '
-        'Column3
+        'StartColumn
         '
-        Me.Column3.HeaderText = "Start"
-        Me.Column3.Name = "Column3"
-        Me.Column3.Width = 54
+        Me.StartColumn.HeaderText = "Start"
+        Me.StartColumn.Name = "StartColumn"
+        Me.StartColumn.Width = 54
         '
-        'Column1
+        'SeverityColumn
         '
-        Me.Column1.HeaderText = "Severity"
-        Me.Column1.Items.AddRange(New Object() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
-        Me.Column1.Name = "Column1"
-        Me.Column1.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.Column1.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.Column1.Width = 70
+        Me.SeverityColumn.HeaderText = "Severity"
+        Me.SeverityColumn.Items.AddRange(New Object() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
+        Me.SeverityColumn.Name = "SeverityColumn"
+        Me.SeverityColumn.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.SeverityColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
+        Me.SeverityColumn.Width = 70
         '
-        'Column2
+        'LocationColumn
         '
-        Me.Column2.HeaderText = "Location"
-        Me.Column2.Items.AddRange(New Object() {"Left", "Front", "Right", "Back"})
-        Me.Column2.Name = "Column2"
-        Me.Column2.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.Column2.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.Column2.Width = 73
+        Me.LocationColumn.HeaderText = "Location"
+        Me.LocationColumn.Items.AddRange(New Object() {"Left", "Front", "Right", "Back"})
+        Me.LocationColumn.Name = "LocationColumn"
+        Me.LocationColumn.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.LocationColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
+        Me.LocationColumn.Width = 73
         '
-        'Column4
+        'AuraColumn
         '
-        Me.Column4.HeaderText = "Aura"
-        Me.Column4.Name = "Column4"
-        Me.Column4.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.Column4.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.Column4.Width = 54
+        Me.AuraColumn.HeaderText = "Aura"
+        Me.AuraColumn.Name = "AuraColumn"
+        Me.AuraColumn.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.AuraColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
+        Me.AuraColumn.Width = 54
         '
-        'Column5
+        'MedicationColumn
         '
-        Me.Column5.HeaderText = "Medication"
-        Me.Column5.Name = "Column5"
-        Me.Column5.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.Column5.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.Column5.Width = 84
+        Me.MedicationColumn.HeaderText = "Medication"
+        Me.MedicationColumn.Name = "MedicationColumn"
+        Me.MedicationColumn.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.MedicationColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
+        Me.MedicationColumn.Width = 84
         '
-        'Column9
+        'BreakfastColumn
         '
-        Me.Column9.HeaderText = "Breakfast"
-        Me.Column9.Name = "Column9"
-        Me.Column9.Width = 58
+        Me.BreakfastColumn.HeaderText = "Breakfast"
+        Me.BreakfastColumn.Name = "BreakfastColumn"
+        Me.BreakfastColumn.Width = 58
         '
-        'Column10
+        'LunchColumn
         '
-        Me.Column10.HeaderText = "Lunch"
-        Me.Column10.Name = "Column10"
-        Me.Column10.Width = 43
+        Me.LunchColumn.HeaderText = "Lunch"
+        Me.LunchColumn.Name = "LunchColumn"
+        Me.LunchColumn.Width = 43
         '
-        'Column11
+        'DinnerColumn
         '
-        Me.Column11.HeaderText = "Dinner"
-        Me.Column11.Name = "Column11"
-        Me.Column11.Width = 44
+        Me.DinnerColumn.HeaderText = "Dinner"
+        Me.DinnerColumn.Name = "DinnerColumn"
+        Me.DinnerColumn.Width = 44
         '
-        'Column7
+        'LikelyCauseColumn
         '
-        Me.Column7.HeaderText = "Likely Cause"
-        Me.Column7.Items.AddRange(New Object() {"Food Type", "Skipping Meals", "Digestive", "Drink Type", "Hydration", "Sleep Quality", "Sleep Length", "Stress", "Sensory Stimuli", "Physical Exercise", "Weather"})
-        Me.Column7.Name = "Column7"
-        Me.Column7.Width = 66
+        Me.LikelyCauseColumn.HeaderText = "Likely Cause"
+        Me.LikelyCauseColumn.Items.AddRange(New Object() {"Food Type", "Skipping Meals", "Digestive", "Drink Type", "Hydration", "Sleep Quality", "Sleep Length", "Stress", "Sensory Stimuli", "Physical Exercise", "Weather"})
+        Me.LikelyCauseColumn.Name = "LikelyCauseColumn"
+        Me.LikelyCauseColumn.Width = 66
         '
-        'Column6
+        'DurationColumn
         '
-        Me.Column6.HeaderText = "Duration"
-        Me.Column6.Items.AddRange(New Object() {"1-2 hours", "2-4 hours", "4-6 hours", "6-8 hours", "8-10 hours", "10+ hours"})
-        Me.Column6.Name = "Column6"
-        Me.Column6.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.Column6.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.Column6.Width = 72
+        Me.DurationColumn.HeaderText = "Duration"
+        Me.DurationColumn.Items.AddRange(New Object() {"1-2 hours", "2-4 hours", "4-6 hours", "6-8 hours", "8-10 hours", "10+ hours"})
+        Me.DurationColumn.Name = "DurationColumn"
+        Me.DurationColumn.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.DurationColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
+        Me.DurationColumn.Width = 72
         '
-        'Column8
+        'NotesColumn
         '
-        Me.Column8.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
-        Me.Column8.HeaderText = "Notes"
-        Me.Column8.Name = "Column8"
+        Me.NotesColumn.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.NotesColumn.HeaderText = "Notes"
+        Me.NotesColumn.Name = "NotesColumn"
         '
         'AcuteMigraineForm
         '
@@ -251,15 +251,15 @@ Partial Class AcuteMigraineForm
     Friend WithEvents MigraineMonthCalendar As System.Windows.Forms.MonthCalendar
     Friend WithEvents RemoveButton As System.Windows.Forms.Button
     Friend WithEvents AnalyzeButton As System.Windows.Forms.Button
-    Friend WithEvents Column3 As DataGridViewTextBoxColumn
-    Friend WithEvents Column1 As DataGridViewComboBoxColumn
-    Friend WithEvents Column2 As DataGridViewComboBoxColumn
-    Friend WithEvents Column4 As DataGridViewCheckBoxColumn
-    Friend WithEvents Column5 As DataGridViewCheckBoxColumn
-    Friend WithEvents Column9 As DataGridViewCheckBoxColumn
-    Friend WithEvents Column10 As DataGridViewCheckBoxColumn
-    Friend WithEvents Column11 As DataGridViewCheckBoxColumn
-    Friend WithEvents Column7 As DataGridViewComboBoxColumn
-    Friend WithEvents Column6 As DataGridViewComboBoxColumn
-    Friend WithEvents Column8 As DataGridViewTextBoxColumn
+    Friend WithEvents StartColumn As DataGridViewTextBoxColumn
+    Friend WithEvents SeverityColumn As DataGridViewComboBoxColumn
+    Friend WithEvents LocationColumn As DataGridViewComboBoxColumn
+    Friend WithEvents AuraColumn As DataGridViewCheckBoxColumn
+    Friend WithEvents MedicationColumn As DataGridViewCheckBoxColumn
+    Friend WithEvents BreakfastColumn As DataGridViewCheckBoxColumn
+    Friend WithEvents LunchColumn As DataGridViewCheckBoxColumn
+    Friend WithEvents DinnerColumn As DataGridViewCheckBoxColumn
+    Friend WithEvents LikelyCauseColumn As DataGridViewComboBoxColumn
+    Friend WithEvents DurationColumn As DataGridViewComboBoxColumn
+    Friend WithEvents NotesColumn As DataGridViewTextBoxColumn
 End Class
