@@ -11,7 +11,7 @@ Public Class Version
 
         Try
 
-            Dim req As HttpWebRequest = HttpWebRequest.Create(sourceURL.ToString())
+            Dim req As HttpWebRequest = HttpWebRequest.Create(sourceURL)
             req.UseDefaultCredentials = True
             req.PreAuthenticate = True
             req.Credentials = CredentialCache.DefaultCredentials
@@ -20,8 +20,7 @@ Public Class Version
             Dim sr As Stream = resp.GetResponseStream()
 
             Dim ms As Byte() = New Byte(100000) {}
-            Dim read As Integer = ms.Length
-            Dim numBytesToRead As Integer = read
+            Dim numBytesToRead As Integer = ms.Length
 
             Dim numBytesRead As Integer = 0
 
@@ -75,8 +74,8 @@ Public Class Version
         web.Credentials = CredentialCache.DefaultCredentials
 
         Dim SourceURL As String = "https://updates.example/downloads/AcuteMigraine/AcuteMigraine Installer.zip"
-        Dim zipPath As String = My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.zip"
-        Dim installer As String = My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\AcuteMigraine Installer.exe"
+        Dim zipPath As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\AcuteMigraine Installer.zip"
+        Dim installer As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\AcuteMigraine Installer.exe"
         web.DownloadFile(SourceURL, zipPath)
 
         Using zip As ZipArchive = ZipFile.OpenRead(zipPath)
