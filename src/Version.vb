@@ -17,15 +17,15 @@ Public Class Version
             req.Credentials = CredentialCache.DefaultCredentials
 
             Dim resp As HttpWebResponse = req.GetResponse()
-            Dim sr As Stream = resp.GetResponseStream()
+            Dim responseStream As Stream = resp.GetResponseStream()
 
-            Dim ms As Byte() = New Byte(100000) {}
-            Dim numBytesToRead As Integer = ms.Length
+            Dim buffer As Byte() = New Byte(100000) {}
+            Dim numBytesToRead As Integer = buffer.Length
 
             Dim numBytesRead As Integer = 0
 
             Do While numBytesToRead > 0
-                Dim n As Integer = sr.Read(ms, numBytesRead, numBytesToRead)
+                Dim n As Integer = responseStream.Read(buffer, numBytesRead, numBytesToRead)
 
                 If n = 0 Then
                     Exit Do
@@ -40,13 +40,13 @@ Public Class Version
 
             Dim fs As New FileStream(folder + "\acutemigraine_version.txt", FileMode.OpenOrCreate, FileAccess.Write)
 
-            fs.Write(ms, 0, numBytesRead)
-            sr.Close()
+            fs.Write(buffer, 0, numBytesRead)
+            responseStream.Close()
             fs.Close()
 
-            Dim sr2 As StreamReader = New StreamReader(folder + "\acutemigraine_version.txt")
-            Dim newVersion As System.Version = New System.Version(sr2.ReadToEnd().Trim()) 'contains the version information
-            sr2.Close()
+            Dim reader As StreamReader = New StreamReader(folder + "\acutemigraine_version.txt")
+            Dim newVersion As System.Version = New System.Version(reader.ReadToEnd().Trim()) 'contains the version information
+            reader.Close()
 
             'version number comparison and choice to update or not 
             If newVersion > New System.Version(Application.ProductVersion) Then
