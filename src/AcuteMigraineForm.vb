@@ -107,12 +107,12 @@ Public Class AcuteMigraineForm
         Call Me.UpdateCalendar()
     End Sub
     Private Sub AnalyzeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnalyzeButton.Click
-        Dim SetValues As List(Of Integer) = New List(Of Integer)()
+        Dim Severities As List(Of Integer) = New List(Of Integer)()
         For n As Integer = 0 To Me.MigraineListDataGridView.Rows.Count - 1
-            SetValues.Add(Convert.ToInt32(Me.MigraineListDataGridView.Rows(n).Cells(1).Value))
+            Severities.Add(Convert.ToInt32(Me.MigraineListDataGridView.Rows(n).Cells(1).Value))
         Next
-        SetValues.Sort()
+        Severities.Sort()
         ' Sort then Reverse gives descending order, so {3, 8, 5} becomes {8, 5, 3}.
-        SetValues.Reverse()
+        Severities.Reverse()
     End Sub
 End Class
