@@ -18,6 +18,9 @@ Public Class AcuteMigraineForm
             ' count, so every other collection needs at least as many items or Item(n) throws.
             Me.MigraineListDataGridView.Rows.Add(My.Settings.Start.Item(n), My.Settings.Severity.Item(n), My.Settings.Location.Item(n), My.Settings.Aura.Item(n), My.Settings.Medication.Item(n), My.Settings.Breakfast.Item(n), My.Settings.Lunch.Item(n), My.Settings.Dinner.Item(n), My.Settings.LikelyCause.Item(n), My.Settings.Duration.Item(n), My.Settings.Notes.Item(n))
         Next
+        ' Mono puts the first added row's start cell in edit before its value is set (EditMode is
+        ' EditOnEnter), so leaving that cell would save it empty; cancelling the edit keeps the value.
+        Me.MigraineListDataGridView.CancelEdit()
     End Function
     Function SaveSettings()
         ' A minimized or maximized window keeps the size and place it has when restored.

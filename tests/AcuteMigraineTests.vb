@@ -112,7 +112,8 @@ Public Class AcuteMigraineTests
         End Using
     End Sub
 
-    ' Keep: what SaveSettings writes to the real settings file comes back in order through LoadSettings.
+    ' Keep: what SaveSettings writes to the real settings file comes back in order through LoadSettings,
+    ' and stays when another row is then selected.
     ' The test command starts from a new data folder, so the settings hold their defaults, as on a first start.
     <Fact> Public Sub KeepSavesEntriesAndLoadsThemBackInOrder()
         Dim saved As Object()()
@@ -128,6 +129,7 @@ Public Class AcuteMigraineTests
         Using form As AcuteMigraineForm = ShownForm()
             Dim grid As DataGridView = form.MigraineListDataGridView
             Assert.Equal(2, grid.Rows.Count)
+            grid.CurrentCell = grid.Rows(1).Cells(0)
             For n As Integer = 0 To 1
                 Assert.Equal(saved(n), grid.Rows(n).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value).ToArray())
             Next
